@@ -9,115 +9,11 @@ Namespace ASP
 <System.Runtime.CompilerServices.CompilerGlobalScope()>
 Public Class insurance_insuranceclosing_aspx
     Inherits Global.InsuranceClosing
+    Implements System.Web.SessionState.IRequiresSessionState
 
     Private Shared __initialized As Boolean
     Private Shared __stringResource As Object
     Private Shared __fileDependencies As Object
-
-    '''<summary>
-    '''ScriptManager1 control.
-    '''</summary>
-    Protected WithEvents ScriptManager1 As Global.System.Web.UI.ScriptManager
-
-    '''<summary>
-    '''UpdateProgress1 control.
-    '''</summary>
-    Protected WithEvents UpdateProgress1 As Global.System.Web.UI.UpdateProgress
-
-    '''<summary>
-    '''txtptno control.
-    '''</summary>
-    Protected WithEvents txtptno As Global.System.Web.UI.WebControls.TextBox
-
-    '''<summary>
-    '''txtPatName control.
-    '''</summary>
-    Protected WithEvents txtPatName As Global.System.Web.UI.WebControls.TextBox
-
-    '''<summary>
-    '''hiddenInsCode control.
-    '''</summary>
-    Protected WithEvents hiddenInsCode As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-
-    '''<summary>
-    '''txtInsName control.
-    '''</summary>
-    Protected WithEvents txtInsName As Global.System.Web.UI.WebControls.TextBox
-
-    '''<summary>
-    '''txtPolicyNo control.
-    '''</summary>
-    Protected WithEvents txtPolicyNo As Global.System.Web.UI.WebControls.TextBox
-
-    '''<summary>
-    '''btnSearch control.
-    '''</summary>
-    Protected WithEvents btnSearch As Global.System.Web.UI.WebControls.Button
-
-    '''<summary>
-    '''grdBatch control.
-    '''</summary>
-    Protected WithEvents grdBatch As Global.System.Web.UI.WebControls.GridView
-
-    '''<summary>
-    '''div_GridDatasOnly control.
-    '''</summary>
-    Protected WithEvents div_GridDatasOnly As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-
-    '''<summary>
-    '''divGrid control.
-    '''</summary>
-    Protected WithEvents divGrid As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-
-    '''<summary>
-    '''DivNocontent control.
-    '''</summary>
-    Protected WithEvents DivNocontent As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-
-    '''<summary>
-    '''hdnInsSlNo control.
-    '''</summary>
-    Protected WithEvents hdnInsSlNo As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-
-    '''<summary>
-    '''hdnReason control.
-    '''</summary>
-    Protected WithEvents hdnReason As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-
-    '''<summary>
-    '''infodiv control.
-    '''</summary>
-    Protected WithEvents infodiv As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-
-    '''<summary>
-    '''VisitListHolder control.
-    '''</summary>
-    Protected WithEvents VisitListHolder As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-
-    '''<summary>
-    '''btSave control.
-    '''</summary>
-    Protected WithEvents btSave As Global.System.Web.UI.WebControls.Button
-
-    '''<summary>
-    '''MsgButton control.
-    '''</summary>
-    Protected WithEvents MsgButton As Global.System.Web.UI.WebControls.Button
-
-    '''<summary>
-    '''hdn_banner control.
-    '''</summary>
-    Protected WithEvents hdn_banner As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-
-    '''<summary>
-    '''hdn_value control.
-    '''</summary>
-    Protected WithEvents hdn_value As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-
-    '''<summary>
-    '''DailyVisitEntry control.
-    '''</summary>
-    Protected WithEvents DailyVisitEntry As Global.System.Web.UI.HtmlControls.HtmlForm
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Public Sub New()
