@@ -1,10 +1,17 @@
 # Sourced by start.sh and test.sh: installs what is missing, starts PostgreSQL, prepares the database
-# (role, database, schema) and builds the site into src/bin; start_site and stop_started serve it.
+# (role, database, schema) and builds the site into src/bin; start_site serves it. At exit it stops what it
+# started.
 set -euo pipefail
 ROOT=$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)
 RUN=/tmp/insurance-closing
 STARTED_PIDS=()
 STARTED_CLUSTER=
+stop_started() {
+    [ ${#STARTED_PIDS[@]} -eq 0 ] || kill "${STARTED_PIDS[@]}" 2>/dev/null || true
+    wait 2>/dev/null || true
+    [ -z "$STARTED_CLUSTER" ] || pg_ctlcluster $STARTED_CLUSTER stop
+}
+trap stop_started EXIT
 
 missing=$(for p in mono-devel mono-fastcgi-server4 libmono-system-web-extensions4.0-cil nginx postgresql curl; do
     dpkg -s "$p" >/dev/null 2>&1 || echo "$p"; done)
@@ -42,10 +49,4 @@ start_site() {
     done
     echo "the site did not answer at http://127.0.0.1:8080" >&2
     return 1
-}
-
-stop_started() {
-    [ ${#STARTED_PIDS[@]} -eq 0 ] || kill "${STARTED_PIDS[@]}" 2>/dev/null || true
-    wait 2>/dev/null || true
-    [ -z "$STARTED_CLUSTER" ] || pg_ctlcluster $STARTED_CLUSTER stop
 }
