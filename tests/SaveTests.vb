@@ -21,7 +21,9 @@ Public Class SaveTests
             Assert.Equal("H7 U7 true true", ClosingOf(second))
             Assert.Null(ClosingOf(untouched))
             Assert.Contains("ShowError('Info','Data saved successfully ');", site.Html)
-            Assert.DoesNotContain("value=", Regex.Match(site.Html, "<input[^>]*name=""txtPatName""[^>]*>").Value)
+            Dim nameBox As Match = Regex.Match(site.Html, "<input[^>]*name=""txtPatName""[^>]*>")
+            Assert.True(nameBox.Success)
+            Assert.DoesNotContain("value=", nameBox.Value)
             For Each closed As TestInsurance In {first, second}
                 Assert.Contains("Closed today", site.Row(closed).Cells(3))
                 Assert.Contains("disabled", site.Row(closed).CheckBox)
