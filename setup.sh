@@ -20,8 +20,8 @@ if [ -n "$missing" ]; then
     DEBIAN_FRONTEND=noninteractive apt-get install -y -q $missing
 fi
 
-read -r pg_version pg_cluster _ < <(pg_lsclusters -h | head -n 1)
-if ! pg_lsclusters -h | head -n 1 | grep -q online; then
+read -r pg_version pg_cluster _ pg_status _ < <(pg_lsclusters -h | head -n 1)
+if [[ "$pg_status" != online* ]]; then
     pg_ctlcluster "$pg_version" "$pg_cluster" start
     STARTED_CLUSTER="$pg_version $pg_cluster"
 fi
