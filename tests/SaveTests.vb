@@ -40,7 +40,7 @@ Public Class SaveTests
             site.SignIn("U7", "H7")
             site.Press("btnSearch", New Dictionary(Of String, String) From {{"hiddenInsCode", rows.InsCode}})
             ' Another user closes the second one before this user saves: it can be closed only once.
-            TestRows.Sql("INSERT INTO insurance_closing VALUES (@p0, @p1, 'H0', 'OTHER', current_date, current_date)", second.InsSlno, second.PtNo)
+            TestRows.CloseAsAnotherUser(second, 0)
             site.Press("btSave", New Dictionary(Of String, String), site.Row(first), site.Row(second))
 
             Assert.Contains("ShowError('Error','Cannot save.');", site.Html)

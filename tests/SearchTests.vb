@@ -1,19 +1,23 @@
 Imports Xunit
 
 Public Class SearchTests
+    ''' <summary>Searches by one field, the other search fields emptied.</summary>
     Private Shared Function Search(ByVal site As Site, ByVal field As String, ByVal value As String) As List(Of Integer)
-        site.Press("btnSearch", New Dictionary(Of String, String) From {{field, value}})
+        Dim fields As New Dictionary(Of String, String) From {{"txtptno", ""}, {"txtPatName", ""}, {"txtPolicyNo", ""}, {"hiddenInsCode", ""}}
+        fields(field) = value
+        site.Press("btnSearch", fields)
         Return site.Listed()
     End Function
 
     <Fact>
-    Public Sub APatientNumberOfTenCharactersOrOfFewerThanEightFindsThatPatientOnly()
+    Public Sub APatientNumberOfTenOrOfFewerThanEightCharactersOrAPolicyNumberFindsThatInsuranceOnly()
         Using rows As New TestRows(), site As New Site()
             Dim ins As TestInsurance = rows.AddInsurance("FIRST")
             rows.AddInsurance("SECOND")
             site.SignIn("U1", "H1")
             Assert.Equal({ins.InsSlno}, Search(site, "txtptno", "AB" & ins.PtNo))
             Assert.Equal({ins.InsSlno}, Search(site, "txtptno", ins.PtNo.TrimStart("0"c)))
+            Assert.Equal({ins.InsSlno}, Search(site, "txtPolicyNo", ins.PolicyNo))
         End Using
     End Sub
 
@@ -39,16 +43,6 @@ Public Class SearchTests
             Assert.Contains("Closed today", site.Row(closedToday).Cells(3))
             Assert.Contains("disabled", site.Row(closedToday).CheckBox)
             Assert.DoesNotContain("Closed today", site.Row(open).Cells(3))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub APolicyNumberFindsThatInsuranceOnly()
-        Using rows As New TestRows(), site As New Site()
-            Dim ins As TestInsurance = rows.AddInsurance("FIRST")
-            rows.AddInsurance("SECOND")
-            site.SignIn("U1", "H1")
-            Assert.Equal({ins.InsSlno}, Search(site, "txtPolicyNo", ins.PolicyNo))
         End Using
     End Sub
 

@@ -113,12 +113,15 @@ Public Class TestRows
         Sql("INSERT INTO patient (pt_no, pt_name, pt_status) VALUES (@p0, @p1, 'AD')", ins.PtNo, ins.Name)
         ins.InsSlno = CInt(Sql("INSERT INTO patient_insurance (pt_no, ins_code, policy_no, ind_pfdate, ind_pto) " &
                                "VALUES (@p0, @p1, @p2, current_date - 10, current_date + 355) RETURNING ins_slno", ins.PtNo, InsCode, ins.PolicyNo))
-        If closedDaysAgo >= 0 Then
-            Sql("INSERT INTO insurance_closing (ins_slno, pt_no, mh_code, us_code, valid_upto, closed_on) " &
-                "VALUES (@p0, @p1, 'H0', 'OTHER', current_date, current_date - @p2)", ins.InsSlno, ins.PtNo, closedDaysAgo)
-        End If
+        If closedDaysAgo >= 0 Then CloseAsAnotherUser(ins, closedDaysAgo)
         Return ins
     End Function
+
+    ''' <summary>Closes the insurance as another hospital's user (H0, OTHER) did, that many days ago.</summary>
+    Public Shared Sub CloseAsAnotherUser(ByVal ins As TestInsurance, ByVal daysAgo As Integer)
+        Sql("INSERT INTO insurance_closing (ins_slno, pt_no, mh_code, us_code, valid_upto, closed_on) " &
+            "VALUES (@p0, @p1, 'H0', 'OTHER', current_date, current_date - @p2)", ins.InsSlno, ins.PtNo, daysAgo)
+    End Sub
 
     Public Shared Function Sql(ByVal text As String, ParamArray values() As Object) As Object
         Using connection As New NpgsqlConnection(ConnectionString), command As New NpgsqlCommand(text, connection)
