@@ -45,8 +45,8 @@ Partial Class InsuranceClosing
         Try
             LoadPageContent()
         Catch ex As Exception
-            ' Exceptions are logged and not rethrown, so a failed search shows no error to the
-            ' user.
+            ' LoadPageContent tells the user when loading the list fails. Anything else is logged
+            ' and not rethrown.
             objGenFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -90,6 +90,7 @@ Partial Class InsuranceClosing
                 grdBatch.DataSource = dtRes
                 grdBatch.DataBind()
                 Me.divGrid.Visible = True
+                Me.infodiv.Visible = True
                 Me.DivNocontent.Visible = False
                 For grdCount As Integer = 0 To grdBatch.Rows.Count - 1
                     ' Rows marked "CL" get a disabled checkbox and rows marked "NCL" an enabled
@@ -115,6 +116,7 @@ Partial Class InsuranceClosing
             btSave.Enabled = False
         Catch ex As Exception
             objGenFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            RunScript("ShowError('Error','Cannot load data.');", False)
         End Try
     End Sub
     Public Sub CLearControls()
@@ -139,8 +141,8 @@ Partial Class InsuranceClosing
                     ' Save reads the ticked rows by cell position (1, 7 and 9), so reordering the
                     ' grid columns changes which values get saved.
                     objInsDto.Ins_Slno = grdBatch.Rows(iCount).Cells(9).Text
-                    ' A missing session value throws here. The outer catch only logs it, so the
-                    ' user sees no message.
+                    ' A missing session value throws here. The outer catch logs it and tells the
+                    ' user that the save failed.
                     objInsDto.MH_CODE = Session("HoCode").ToString()
                     objInsDto.US_CODE = Session("UserCode").ToString()
                     objInsDto.Ins_Valid_Upto = grdBatch.Rows(iCount).Cells(7).Text
@@ -160,6 +162,7 @@ Partial Class InsuranceClosing
             End If
         Catch ex As Exception
             objGenFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            RunScript("ShowError('Error','Cannot save.');", False)
         End Try
     End Sub
     Protected Sub grdBatch_RowDataBound(sender As Object, e As GridViewRowEventArgs) Handles grdBatch.RowDataBound
