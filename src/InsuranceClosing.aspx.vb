@@ -95,11 +95,11 @@ Partial Class InsuranceClosing
                 For grdCount As Integer = 0 To grdBatch.Rows.Count - 1
                     ' Rows marked "CL" get a disabled checkbox and rows marked "NCL" an enabled
                     ' one. Any other value leaves the checkbox as the markup sets it.
-                    Dim hidLookUpText As Label = CType(grdBatch.Rows(grdCount).FindControl("Label4"), Label)
-                    If hidLookUpText.Text = "CL" Then
+                    Dim statusLabel As Label = CType(grdBatch.Rows(grdCount).FindControl("Label4"), Label)
+                    If statusLabel.Text = "CL" Then
                         Dim checkBoxControl As HtmlInputCheckBox = CType(grdBatch.Rows(grdCount).FindControl("ChkStatusIns"), HtmlInputCheckBox)
                         checkBoxControl.Disabled = True
-                    ElseIf hidLookUpText.Text = "NCL" Then
+                    ElseIf statusLabel.Text = "NCL" Then
                         Dim checkBoxControl As HtmlInputCheckBox = CType(grdBatch.Rows(grdCount).FindControl("ChkStatusIns"), HtmlInputCheckBox)
                         checkBoxControl.Disabled = False
                     End If
@@ -119,7 +119,7 @@ Partial Class InsuranceClosing
             RunScript("ShowError('Error','Cannot load data.');", False)
         End Try
     End Sub
-    Public Sub CLearControls()
+    Public Sub ClearControls()
         txtPatName.Text = ""
         txtPolicyNo.Text = ""
         txtptno.Text = ""
@@ -153,8 +153,8 @@ Partial Class InsuranceClosing
             Next
             If objInsMstBLL.SaveInsuranceClosing(objInsMstDto) Then
                 objGenFun.RunScript(Me, "ShowError('Info','Data saved successfully ');", False)
-                CLearControls()
-                ' CLearControls leaves hiddenInsCode alone, so the refreshed list is still
+                ClearControls()
+                ' ClearControls leaves hiddenInsCode alone, so the refreshed list is still
                 ' filtered by the chosen insurer.
                 btnSearch_Click(Nothing, Nothing)
             Else
