@@ -51,13 +51,10 @@ Partial Class InsuranceClosing
         End Try
     End Sub
     Private Sub LoadPageContent()
-        Dim objGenFuns As New GenFunction
         Dim objInsMstBLL As New InsuranceBLL
-        Dim objInsMstDto As New InsuranceDto
         Dim strPatName, strRefNo, strInsCode, strPolicyNo As String
         Dim objPatientBLL As New PatientBLL
         Dim dtRes As DataTable = New DataTable
-        Dim objCondition As Criteria = New Criteria()
         strRefNo = ""
         strPatName = ""
         strPolicyNo = ""
@@ -128,8 +125,6 @@ Partial Class InsuranceClosing
         Try
             Dim objInsMstBLL As New InsuranceBLL
             Dim objInsMstDto As New InsuranceClosingDto
-            Dim _objGenFuncs As New GenFunction
-            Dim objGenFun As New GenFunction()
             Dim arrAuditLog As New List(Of ApplogDto)
 
             ' If no row is ticked, SaveInsuranceClosing is still called, with an empty list.
@@ -173,7 +168,6 @@ Partial Class InsuranceClosing
                 e.Row.TableSection = TableRowSection.TableHeader
             End If
         Catch ex As Exception
-            Dim objGenFun As New GenFunction()
             objGenFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
