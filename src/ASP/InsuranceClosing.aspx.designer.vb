@@ -601,7 +601,6 @@ Public Class insurance_insuranceclosing_aspx
     Private Sub __BuildControl__control10(ByVal __ctrl As DataControlFieldCollection)
         Dim serialField As BoundField = Me.__BuildControl__control11()
         __ctrl.Add(serialField)
-        Dim insSlNoField As BoundField
         Dim patientNoField As BoundField = Me.__BuildControl__control14()
         __ctrl.Add(patientNoField)
         Dim patientNameField As TemplateField = Me.__BuildControl__control17()
@@ -618,7 +617,7 @@ Public Class insurance_insuranceclosing_aspx
         __ctrl.Add(policyToField)
         Dim checkField As TemplateField = Me.__BuildControl__control44()
         __ctrl.Add(checkField)
-        insSlNoField = Me.__BuildControl__control51()
+        Dim insSlNoField As BoundField = Me.__BuildControl__control51()
         __ctrl.Add(insSlNoField)
     End Sub
 
